@@ -62,7 +62,7 @@ Public Class Cliente
         'Path donde se generan los archivos xml y pfx con cert/key
         Dim archXMLTA As String
 
-        objWSFEV1.Url = "https://servicios1.afip.gov.ar/wsfev1/service.asmx"
+        objWSFEV1.Url = Configuration.ConfigurationManager.AppSettings("wsfev1")
 
         archXMLTA = "C:\FE\" & cboEmpresa.Text & ".xml"
 
@@ -75,7 +75,7 @@ Public Class Cliente
         ' Me fijo si el TA es válido.
         Dim objXMLDoc As XmlDocument
         objXMLDoc = New XmlDocument
-        objXMLDoc.Load(archXMLTA)
+        objXMLDoc.LoadXml(IO.File.ReadAllText(archXMLTA))
 
         ' This implicit String to Date conversion uses the culture set in Cliente_Load.
         Dim expirationTime As Date = objXMLDoc.SelectSingleNode("/loginTicketResponse/header/expirationTime").InnerText
