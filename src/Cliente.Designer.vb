@@ -77,6 +77,7 @@ Partial Class Cliente
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.cmdSalir = New System.Windows.Forms.Button()
         Me.cmdConsultar = New System.Windows.Forms.Button()
+        Me.cmdUltimo = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.txtDocNro = New System.Windows.Forms.TextBox()
         Me.Label11 = New System.Windows.Forms.Label()
@@ -649,6 +650,15 @@ Partial Class Cliente
         Me.cmdConsultar.Text = "Consultar"
         Me.cmdConsultar.UseVisualStyleBackColor = True
         '
+        'cmdUltimo
+        '
+        Me.cmdUltimo.Location = New System.Drawing.Point(321, 120)
+        Me.cmdUltimo.Name = "cmdUltimo"
+        Me.cmdUltimo.Size = New System.Drawing.Size(98, 23)
+        Me.cmdUltimo.TabIndex = 77
+        Me.cmdUltimo.Text = "Último"
+        Me.cmdUltimo.UseVisualStyleBackColor = True
+        '
         'Label10
         '
         Me.Label10.AutoSize = True
@@ -727,6 +737,7 @@ Partial Class Cliente
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.txtResultado)
         Me.Controls.Add(Me.cmdConsultar)
+        Me.Controls.Add(Me.cmdUltimo)
         Me.Controls.Add(Me.cmdSalir)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.tabArticulos)
@@ -810,6 +821,7 @@ Partial Class Cliente
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents cmdSalir As System.Windows.Forms.Button
     Friend WithEvents cmdConsultar As System.Windows.Forms.Button
+    Friend WithEvents cmdUltimo As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents cboEmpresa As System.Windows.Forms.ComboBox
     Friend WithEvents Label11 As System.Windows.Forms.Label

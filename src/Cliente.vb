@@ -324,6 +324,21 @@ Public Class Cliente
         End Try
     End Sub
 
+    Private Sub cmdUltimo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUltimo.Click
+
+        If cboEmpresa.Text = "" Then
+            cboEmpresa.Focus()
+            Exit Sub
+        End If
+
+        ' 0 and -1 mean that CompUltimoAutorizado stopped or failed, and it has already said so.
+        Dim nUltimo As Long = CompUltimoAutorizado(cboEmpresa.Text)
+        If nUltimo > 0 Then
+            txtCbteNro.Text = nUltimo
+        End If
+
+    End Sub
+
     ''' <summary>
     ''' Changing company clears the results so they are not shown against another company's
     ''' certificate.

@@ -117,4 +117,22 @@ Public Class ClienteTests
         Assert.Empty(Filas("gridIVA"))
     End Sub
 
+    <Fact>
+    Public Sub UltimoTraeElMayorNumeroQueConsultarEncuentra()
+        Elegir("Alfa", "01 Factura A", "1", "")
+        Clic("cmdUltimo")
+        Assert.Equal("2", Texto("txtCbteNro"))
+        Clic("cmdConsultar")
+        Assert.Equal("76491234567891", Texto("txtCAE"))
+        Assert.Empty(Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub UltimoSinTipoPideElTipo()
+        Elegir("Alfa", Nothing, "1", "5")
+        Clic("cmdUltimo")
+        Assert.Equal({"Debe seleccionar un tipo de comprobante"}, Mensajes)
+        Assert.Equal("5", Texto("txtCbteNro"))
+    End Sub
+
 End Class
