@@ -10,6 +10,6 @@ bash stubs/certs.sh tests/bin/Debug/net48
 mono stubs/bin/Debug/net48/Servicios.exe 8931 &
 stub=$!
 trap 'kill $stub' EXIT
-until (echo > /dev/tcp/127.0.0.1/8931) 2>/dev/null; do sleep 0.2; done
+until (echo > /dev/tcp/127.0.0.1/8931) 2>/dev/null; do kill -0 $stub; sleep 0.2; done
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 mono "$runner" tests/bin/Debug/net48/FEConsultaCAE.Tests.dll -parallel none
