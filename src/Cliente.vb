@@ -116,7 +116,7 @@ Public Class Cliente
     End Sub
     ''' <summary>
     ''' Returns the last authorized number. Returns 0 when validation stops early and -1 when the
-    ''' call throws.
+    ''' point of sale or the type can't be read or the call throws.
     ''' </summary>
     Private Function CompUltimoAutorizado(ByVal Empresa As String) As Long
         Dim result As Long = 0
@@ -133,6 +133,10 @@ Public Class Cliente
             MessageBox.Show("Debe ingresar un punto de venta")
             Exit Function
         End If
+
+        ' As in cmdConsultar_Click, the chosen company's ticket is loaded first, so the expiry, token
+        ' and sign below are its own and not those of the company shown before.
+        Call CargarTA()
 
         dFechaHoraActual = Now
 
@@ -154,18 +158,18 @@ Public Class Cliente
         'LLAMO AL METODO
         '*************** Informacion general para los metodos ********************
         Dim objFeCompUlt As wsfev1.FERecuperaLastCbteResponse
-        Dim nPtoVta As Long = Long.Parse(txtPtoVta.Text)
-        ' Items look like "01 Factura A", so the first two characters "01" give type 1. Text of
-        ' two characters or fewer is parsed whole.
-        If Len(cboCbteTipo.Text) > 2 Then
-            CbteTipo = Long.Parse(cboCbteTipo.Text.Substring(0, 2))
-        Else
-            CbteTipo = Long.Parse(cboCbteTipo.Text)
-        End If
-
-        Dim rq As Integer
-        Dim rp As Integer
         Try
+            Dim nPtoVta As Long = Long.Parse(txtPtoVta.Text)
+            ' Items look like "01 Factura A", so the first two characters "01" give type 1. Text of
+            ' two characters or fewer is parsed whole.
+            If Len(cboCbteTipo.Text) > 2 Then
+                CbteTipo = Long.Parse(cboCbteTipo.Text.Substring(0, 2))
+            Else
+                CbteTipo = Long.Parse(cboCbteTipo.Text)
+            End If
+
+            Dim rq As Integer
+            Dim rp As Integer
             '------------------ Voy a obtener el último comprobante autorizado del punto de venta----
             objFeCompUlt = objWSFEV1.FECompUltimoAutorizado(FEAuthRequest, nPtoVta, CbteTipo)
             '------------------------------------------------------------
@@ -247,16 +251,16 @@ Public Class Cliente
         Dim objFCConsulta As New FECompConsultaReq
         Dim objFCConsultaResponse As FECompConsultaResponse
 
-        objFCConsulta.PtoVta = Long.Parse(txtPtoVta.Text)
-        If Len(cboCbteTipo.Text) > 2 Then
-            objFCConsulta.CbteTipo = Long.Parse(cboCbteTipo.Text.Substring(0, 2))
-        Else
-            objFCConsulta.CbteTipo = Long.Parse(cboCbteTipo.Text)
-        End If
-
-        objFCConsulta.CbteNro = txtCbteNro.Text
-        '--------------------------------------------------------------------------
         Try
+            objFCConsulta.PtoVta = Long.Parse(txtPtoVta.Text)
+            If Len(cboCbteTipo.Text) > 2 Then
+                objFCConsulta.CbteTipo = Long.Parse(cboCbteTipo.Text.Substring(0, 2))
+            Else
+                objFCConsulta.CbteTipo = Long.Parse(cboCbteTipo.Text)
+            End If
+
+            objFCConsulta.CbteNro = txtCbteNro.Text
+            '--------------------------------------------------------------------------
             objFCConsultaResponse = objWSFEV1.FECompConsultar(FEAuthRequest, objFCConsulta)
 
             '-----------------------------------------------------------------------

@@ -118,6 +118,15 @@ Public Class ClienteTests
     End Sub
 
     <Fact>
+    Public Sub UnPuntoDeVentaQueNoEsNumeroSeAvisaSinCaerse()
+        Elegir("Alfa", "01 Factura A", "uno", "1")
+        Clic("cmdConsultar")
+        Clic("cmdUltimo")
+        Assert.Equal(2, Mensajes.Count)
+        Assert.Equal({"", "1"}, {"txtCAE", "txtCbteNro"}.Select(AddressOf Texto))
+    End Sub
+
+    <Fact>
     Public Sub UltimoTraeElMayorNumeroQueConsultarEncuentra()
         Elegir("Alfa", "01 Factura A", "1", "")
         Clic("cmdUltimo")
@@ -125,6 +134,15 @@ Public Class ClienteTests
         Clic("cmdConsultar")
         Assert.Equal("76491234567891", Texto("txtCAE"))
         Assert.Empty(Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub UltimoUsaElTicketDeLaEmpresaElegida()
+        Elegir("Alfa", "01 Factura A", "1", "1")
+        Clic("cmdConsultar")
+        Elegir("Beta", "01 Factura A", "2", "")
+        Clic("cmdUltimo")
+        Assert.Equal({"30714567893", "7"}, {"txtCUITTA", "txtCbteNro"}.Select(AddressOf Texto))
     End Sub
 
     <Fact>
