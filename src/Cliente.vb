@@ -100,9 +100,9 @@ Public Class Cliente
             ' relation node.
             byteTokenAutorizacion = Convert.FromBase64String(thisNode.ChildNodes.Item(0).InnerText)
             Dim xmlTokenAutorizacion As String = Encoding.UTF8.GetString(byteTokenAutorizacion)
-            Dim dd As New XmlDocument
-            dd.LoadXml(xmlTokenAutorizacion)
-            Dim nodos As XmlNodeList = dd.SelectNodes("/sso/operation/login/relations/relation")
+            Dim docTokenAutorizacion As New XmlDocument
+            docTokenAutorizacion.LoadXml(xmlTokenAutorizacion)
+            Dim nodos As XmlNodeList = docTokenAutorizacion.SelectNodes("/sso/operation/login/relations/relation")
             txtCUITTA.Text = nodos(0).Attributes("key").InnerText
 
         Next
