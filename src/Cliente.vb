@@ -168,8 +168,8 @@ Public Class Cliente
                 CbteTipo = Long.Parse(cboCbteTipo.Text)
             End If
 
-            Dim rq As Integer
-            Dim rp As Integer
+            Dim nError As Integer
+            Dim nEvento As Integer
             '------------------ Voy a obtener el último comprobante autorizado del punto de venta----
             objFeCompUlt = objWSFEV1.FECompUltimoAutorizado(FEAuthRequest, nPtoVta, CbteTipo)
             '------------------------------------------------------------
@@ -178,13 +178,13 @@ Public Class Cliente
             End If
 
             If Not objFeCompUlt.Errors Is Nothing Then
-                For rq = 0 To objFeCompUlt.Errors.Length - 1
-                    MessageBox.Show("Código: " & objFeCompUlt.Errors(rq).Code.ToString & vbNewLine & "Mensaje: " & objFeCompUlt.Errors(rq).Msg)
+                For nError = 0 To objFeCompUlt.Errors.Length - 1
+                    MessageBox.Show("Código: " & objFeCompUlt.Errors(nError).Code.ToString & vbNewLine & "Mensaje: " & objFeCompUlt.Errors(nError).Msg)
                 Next
             End If
             If Not objFeCompUlt.Events Is Nothing Then
-                For rp = 0 To objFeCompUlt.Events.Length - 1
-                    MessageBox.Show("Código: " & objFeCompUlt.Events(rp).Code.ToString & vbNewLine & "Mensaje: " & objFeCompUlt.Events(rp).Msg)
+                For nEvento = 0 To objFeCompUlt.Events.Length - 1
+                    MessageBox.Show("Código: " & objFeCompUlt.Events(nEvento).Code.ToString & vbNewLine & "Mensaje: " & objFeCompUlt.Events(nEvento).Msg)
                 Next
             End If
         Catch ex As Exception
@@ -205,8 +205,8 @@ Public Class Cliente
 
     Private Sub cmdConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConsultar.Click
 
-        Dim rq As Integer
-        Dim rp As Integer
+        Dim nError As Integer
+        Dim nEvento As Integer
 
         ' Clearing runs before validation so results from a previous query never stay on screen.
         Call LimpiarCampos()
@@ -314,13 +314,13 @@ Public Class Cliente
             End If
             ' Errors and events are shown whether or not a result was returned.
             If Not objFCConsultaResponse.Errors Is Nothing Then
-                For rq = 0 To objFCConsultaResponse.Errors.Length - 1
-                    MessageBox.Show(objFCConsultaResponse.Errors(rq).Code.ToString & ": " & objFCConsultaResponse.Errors(rq).Msg.ToString)
+                For nError = 0 To objFCConsultaResponse.Errors.Length - 1
+                    MessageBox.Show(objFCConsultaResponse.Errors(nError).Code.ToString & ": " & objFCConsultaResponse.Errors(nError).Msg.ToString)
                 Next
             End If
             If Not objFCConsultaResponse.Events Is Nothing Then
-                For rp = 0 To objFCConsultaResponse.Events.Length - 1
-                    MessageBox.Show(objFCConsultaResponse.Events(rp).Code.ToString & ": " & objFCConsultaResponse.Events(rp).Msg.ToString)
+                For nEvento = 0 To objFCConsultaResponse.Events.Length - 1
+                    MessageBox.Show(objFCConsultaResponse.Events(nEvento).Code.ToString & ": " & objFCConsultaResponse.Events(nEvento).Msg.ToString)
                 Next
             End If
         Catch ex As Exception
