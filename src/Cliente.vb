@@ -174,7 +174,7 @@ Public Class Cliente
             objFeCompUlt = objWSFEV1.FECompUltimoAutorizado(FEAuthRequest, nPtoVta, CbteTipo)
             '------------------------------------------------------------
             If Not objFeCompUlt Is Nothing Then
-                result = CLng(objFeCompUlt.CbteNro.ToString)
+                result = objFeCompUlt.CbteNro
             End If
 
             If Not objFeCompUlt.Errors Is Nothing Then
